@@ -58,8 +58,8 @@ Public Class RGB
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ''Color box
-        If (ClD.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-            Panel1.BackColor = ClD.Color
+        If (ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+            Panel1.BackColor = ColorDialog1.Color
 
             Dim Barva As SolidBrush = New SolidBrush(Panel1.BackColor)
             With Barva.Color

@@ -38,8 +38,7 @@ Public Class RGBTests
 
     ' Clicks "Color box" and answers its dialog, which starts at the given colour, with OK or Cancel.
     Private Sub AnswerColorBox(color As Color, answer As String)
-        Dim dialog = CType(GetType(RGB).GetField("ClD", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Form), ColorDialog)
-        dialog.Color = color
+        Form.ColorDialog1.Color = color
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick,
             Sub()

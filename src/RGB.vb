@@ -52,6 +52,15 @@ Public Class RGB
         SerialPort1.Write(TextBox_RGB.Text)
     End Sub
 
+    Private Sub TextBox_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox_R.Validating, TextBox_G.Validating, TextBox_B.Validating
+        ' Sliding and sending read the channel boxes, so a typed value must be a whole number from
+        ' 0 to 255; anything else goes back to the value of the box's slider.
+        Dim Value As Integer
+        If Not Integer.TryParse(sender.Text, Value) OrElse Value < 0 OrElse Value > 255 Then
+            sender.Text = If(sender Is TextBox_R, TrackBar_R, If(sender Is TextBox_G, TrackBar_G, TrackBar_B)).Value
+        End If
+    End Sub
+
     Private Sub Panel1_Paint(sender As Object, e As PaintEventArgs) Handles Panel1.Paint
 
     End Sub
@@ -71,6 +80,7 @@ Public Class RGB
                 TrackBar_G.Value = TextBox_G.Text
                 TrackBar_B.Value = TextBox_B.Text
             End With
+            Barva.Dispose()
         End If
 
 

@@ -102,6 +102,21 @@ Public Class RGBTests
     End Sub
 
     <Fact>
+    Public Sub TypedChannelOutside0To255GoesBackToItsSlider()
+        Slide(Form.TrackBar_R, 255)
+        Slide(Form.TrackBar_G, 128)
+        Form.TextBox_R.Select()
+        Form.TextBox_R.Text = "abc"
+        Form.TrackBar_B.Select()
+        Slide(Form.TrackBar_B, 9)
+        Form.TextBox_G.Select()
+        Form.TextBox_G.Text = "300"
+        Form.EnviarDatos.Select()
+        Assert.Equal("1255128009", Received(AddressOf Form.EnviarDatos.PerformClick))
+        AssertShows(Color.FromArgb(255, 128, 9))
+    End Sub
+
+    <Fact>
     Public Sub ResetColorTurnsBlackAndWritesZero()
         Slide(Form.TrackBar_R, 255)
         Slide(Form.TrackBar_B, 9)

@@ -29,22 +29,22 @@ Public Class RGB
 
     End Sub
 
-    Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar_R.Scroll
+    Private Sub TrackBar_R_Scroll(sender As Object, e As EventArgs) Handles TrackBar_R.Scroll
         TextBox_R.Text = TrackBar_R.Value
         Panel1.BackColor = Color.FromArgb(TextBox_R.Text, TextBox_G.Text, TextBox_B.Text)
     End Sub
 
-    Private Sub TrackBar2_Scroll(sender As Object, e As EventArgs) Handles TrackBar_G.Scroll
+    Private Sub TrackBar_G_Scroll(sender As Object, e As EventArgs) Handles TrackBar_G.Scroll
         TextBox_G.Text = TrackBar_G.Value
         Panel1.BackColor = Color.FromArgb(TextBox_R.Text, TextBox_G.Text, TextBox_B.Text)
     End Sub
 
-    Private Sub TrackBar3_Scroll(sender As Object, e As EventArgs) Handles TrackBar_B.Scroll
+    Private Sub TrackBar_B_Scroll(sender As Object, e As EventArgs) Handles TrackBar_B.Scroll
         TextBox_B.Text = TrackBar_B.Value
         Panel1.BackColor = Color.FromArgb(TextBox_R.Text, TextBox_G.Text, TextBox_B.Text)
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles EnviarDatos.Click
+    Private Sub EnviarDatos_Click(sender As Object, e As EventArgs) Handles EnviarDatos.Click
         ' Each channel gets three decimal digits behind a leading 1, so the code is always ten
         ' digits long. For example, R=255, G=128, B=0 gives 1000000000 + 255000000 + 128000 + 0 =
         ' 1255128000.

@@ -1,8 +1,6 @@
 Imports System.IO.Ports
 Public Class RGB
 
-    Dim ClD As New ColorDialog
-
     Private Sub RGB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         With SerialPort1
             .BaudRate = 9600

@@ -46,7 +46,7 @@ Public Class RGB
         ' Each channel gets three decimal digits behind a leading 1, so the code is always ten
         ' digits long. For example, R=255, G=128, B=0 gives 1000000000 + 255000000 + 128000 + 0 =
         ' 1255128000.
-        TextBox_RGB.Text = CStr(1000000000 + TextBox_R.Text * 1000000 + TextBox_G.Text * 1000 + TextBox_B.Text)
+        TextBox_RGB.Text = 1000000000 + TextBox_R.Text * 1000000 + TextBox_G.Text * 1000 + TextBox_B.Text
         SerialPort1.Write(TextBox_RGB.Text)
     End Sub
 
@@ -68,8 +68,7 @@ Public Class RGB
         If (ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Panel1.BackColor = ColorDialog1.Color
 
-            Dim Barva As SolidBrush = New SolidBrush(Panel1.BackColor)
-            With Barva.Color
+            With Panel1.BackColor
                 TextBox_B.Text = .B
                 TextBox_G.Text = .G
                 TextBox_R.Text = .R
@@ -78,7 +77,6 @@ Public Class RGB
                 TrackBar_G.Value = TextBox_G.Text
                 TrackBar_B.Value = TextBox_B.Text
             End With
-            Barva.Dispose()
         End If
 
 
